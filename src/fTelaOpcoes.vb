@@ -1109,7 +1109,7 @@ Partial Friend Class fTelaOpcoes
 					.Text = vOpcNode(40).NomeOpcao
 					.Col = 2
 					.ColAlignment(2) = 2
-					.Text = "1 - " & vOpcNode(40).Opcoes(0)
+					.Text = "1 - " & vOpcNode(40).Opcoes(1)
 					
 					.Row = 42
 					.Col = 0
@@ -1544,7 +1544,7 @@ Partial Friend Class fTelaOpcoes
 					.Text = vOpcNode(19).NomeOpcao
 					.Col = 2
 					.ColAlignment(2) = 2
-					.Text = "1 - " & vOpcNode(0).Opcoes(1)
+					.Text = "1 - " & vOpcNode(19).Opcoes(1)
 					.Row = 21
 					.Col = 0
 					.Text = 21
@@ -1965,6 +1965,9 @@ Partial Friend Class fTelaOpcoes
 						CRTBAR1.CR_ClicaBotao(crEnumTBBotoes.CR_TB_LIMPAR)
 					Else
 						liCol = 2
+						' The arrow keys move the editor on from liRow; the option follows its row.
+						liRow = pRow
+						liNroOpcao = pRow - 1
 						.Col = liCol
 						.ColSel = 2
 						
@@ -1972,9 +1975,9 @@ Partial Friend Class fTelaOpcoes
 						lnCelTop = (255 * pRow) + .Top
 						' celula alvo
 						Dim loc As System.Drawing.Point = .DataGridView.PointToScreen(.DataGridView.GetCellDisplayRectangle(.DataGridView.CurrentCell.ColumnIndex, .DataGridView.CurrentCell.RowIndex, False).Location)
-						' Screen pixels are turned into twips at 15 per pixel, then 1575 twips are
-						' taken off. A cell at Y = 300 px gives 300 * 15 - 1575 = 2925.
-						lnCelTop = (loc.Y * 15) - 1575
+						' The cell's screen position is taken into the form's own and turned into
+						' twips at 15 per pixel.
+						lnCelTop = PointToClient(loc).Y * 15
 						' The editor starts just right of the "#" and name columns: 450 + 3800 +
 						' 55 = 4305 twips.
 						lnCelLeft = CSng(.ColWidth(0) + .ColWidth(1) + 55)
@@ -2206,7 +2209,8 @@ Partial Friend Class fTelaOpcoes
 						txeValor.SetFocus()
 						Exit Sub
 					Else
-						grParam.Text = Format6(txeValor.Text, "dd/mm/yyyy", 0, 0)
+						' Text drops the mask's literals; FormattedText keeps the date's separators.
+						grParam.Text = Format6(txeValor.FormattedText, "dd/mm/yyyy", 0, 0)
 					End If
 			End Select
 		ElseIf KeyAscii = 46 And vOpcNode(liNroOpcao).Tipo = 2 Then
