@@ -89,7 +89,7 @@ Public Class TelaTests
     End Sub
 
     <Fact>
-    Public Sub Digitar_EnterRecusaVazioNaoNumeroEDataInvalida()
+    Public Sub Digitar_EnterConfereVazioNumeroEData()
         Dim t As New Tela
         t.Abre(9, 0, Sub()
                          t.Edita(16, "")
@@ -101,6 +101,9 @@ Public Class TelaTests
                          t.Edita(2, "31022021")
                          t.Tecla("Return")
                          Assert.Equal("", t.Celula(2))
+                         t.Edita(2, "05032021")
+                         t.Tecla("Return")
+                         Assert.Equal("05/03/2021", t.Celula(2))
                      End Sub)
         Assert.Equal({"Crítica|Erro 667", "Crítica|Erro 168", "Crítica|Erro 22"}, t.Caixas)
     End Sub
@@ -116,7 +119,17 @@ Public Class TelaTests
                          Assert.False(t.Form.txeValor.Visible)
                          Assert.False(t.Ativo(crEnumTBBotoes.CR_TB_GRAVAR))
                      End Sub)
-        Assert.Equal({"9|15|0|a'b|0|0|"}, t.Linhas())
+        t.Abre(3, 0, Sub()
+                         t.Edita(1, "2.5")
+                         t.Botao("SALVA")
+                         Assert.True(t.Espera(Function() t.Celula(1) = "2,50"))
+                     End Sub)
+        t.Abre(7, 0, Sub()
+                         t.Edita(2, "05032021")
+                         t.Botao("SALVA")
+                         Assert.True(t.Espera(Function() t.Celula(2) = "05/03/2021"))
+                     End Sub)
+        Assert.Equal({"3|0|2||0|2,5|", "7|1|3||0|0|05/03/2021 00:00:00", "9|15|0|a'b|0|0|"}, t.Linhas())
         Assert.Contains("Definição de Opção de Módulo Nro.: 16-Rubricas Controladas para Avisos e Alertas: a'b", t.Auditoria())
         Assert.Empty(t.Caixas)
     End Sub
