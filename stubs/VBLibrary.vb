@@ -388,10 +388,7 @@ Namespace VBLibrary
         End Property
 
         ''' <summary>flexHighlightNever (0) hides the selection; any other value shows it.</summary>
-        Public Property HighLight As MSFlexGridLib.HighLightSettings
-            Get
-                Return If(mGrade.DefaultCellStyle.SelectionBackColor = SystemColors.Highlight, 1, 0)
-            End Get
+        Public WriteOnly Property HighLight As MSFlexGridLib.HighLightSettings
             Set(ByVal value As MSFlexGridLib.HighLightSettings)
                 With mGrade.DefaultCellStyle
                     .SelectionBackColor = If(value = 0, .BackColor, SystemColors.Highlight)
