@@ -154,6 +154,12 @@ Friend Class Tela
         If sTexto <> "" Then Xdo("type --delay 40 """ & sTexto & """")
     End Sub
 
+    ''' <summary>Types sTexto over grid row iRow's value, as Edita does, and presses Salvar.</summary>
+    Public Sub Salva(ByVal iRow As Integer, ByVal sTexto As String)
+        Edita(iRow, sTexto)
+        Botao("SALVA")
+    End Sub
+
     Public Sub Tecla(ByVal sTecla As String)
         Xdo("key " & sTecla)
     End Sub
