@@ -65,7 +65,7 @@ Namespace CRToolBar80
         End Function
 
         Public Sub CR_ClicaBotao(ByVal iBotao As crEnumTBBotoes)
-            If mBotoes(iBotao).Available AndAlso mBotoes(iBotao).Enabled Then RaiseEvent Clicado(mBotoes(iBotao))
+            If CR_BotaoAtivo(iBotao) Then RaiseEvent Clicado(mBotoes(iBotao))
         End Sub
 
         ''' <summary>Shows the buttons' captions, or leaves them to the tooltips.</summary>
