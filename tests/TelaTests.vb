@@ -173,7 +173,7 @@ Public Class TelaTests
         Dim t As New Tela
         t.Abre(3, 0, Sub()
                          t.Salva(11, "0")
-                Assert.True(t.Espera(Function() Not t.Ativo(crEnumTBBotoes.CR_TB_LIMPAR)))
+                         Assert.True(t.Espera(Function() Not t.Ativo(crEnumTBBotoes.CR_TB_LIMPAR)))
                          t.Salva(11, "1")
                          Assert.True(t.Espera(Function() t.Celula(11) = "1 - Variável"))
                      End Sub)
