@@ -381,7 +381,7 @@ Module CROpcMgrLib
 
             Case 4 'Pessoal Complementar
 
-                VB6ArrayMethods.Redim6(vOpcNode, 0, 15)
+                VB6ArrayMethods.Redim6(vOpcNode, 0, 14)
 
                 vOpcNode(0).NomeOpcao = "Utiliza rotina de aprovação das admissões"
                 vOpcNode(0).Mascara = "#"
@@ -653,7 +653,7 @@ Module CROpcMgrLib
                 vOpcNode(4).Comentario = vOpcNode(4).Comentario & " como tendo 4 caracteres.)"
                 vOpcNode(4).Opcoes(0) = "Três"
                 vOpcNode(4).Opcoes(1) = "Quatro"
-                vOpcNode(4).Default = "Três"
+                vOpcNode(4).Default = CHAR_0
 
                 vOpcNode(5).NomeOpcao = "Permite rescisão com folha apropriadora calculada"
                 vOpcNode(5).Mascara = "#"
@@ -779,7 +779,7 @@ Module CROpcMgrLib
                 vOpcNode(13).Tamanho = 1
                 vOpcNode(13).Acesso = 1
                 vOpcNode(13).Comentario = "0-Projeto (Padrão), 1-Projeto/Atividade, 2-Projeto/Atividade/Lotação"
-                vOpcNode(13).Comentario = "(O assinalamento padrão é 0-Projeto"
+                vOpcNode(13).Comentario = vOpcNode(13).Comentario & " (O assinalamento padrão é 0-Projeto"
                 vOpcNode(13).Comentario = vOpcNode(13).Comentario & " onde os percentuais de rateio são defenidos em nível de"
                 vOpcNode(13).Comentario = vOpcNode(13).Comentario & " projeto, 1-Projeto/Atividade indica que os percentuais"
                 vOpcNode(13).Comentario = vOpcNode(13).Comentario & " de rateio são definidos em nível de atividade que é "

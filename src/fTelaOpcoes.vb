@@ -73,7 +73,7 @@ Partial Friend Class fTelaOpcoes
 				End Select
 			Case 2
 				Select Case liNroOpcao
-					Case 0, 1
+					Case 0 To 2
 						If txeValor.Text < 0 Or txeValor.Text > 1 Then
 							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
@@ -107,7 +107,7 @@ Partial Friend Class fTelaOpcoes
 				End Select
 			Case 4
 				Select Case liNroOpcao
-					Case 0, 1, 4, 6, 7, 10
+					Case 0, 1, 4, 6, 7, 9, 10
 						If txeValor.Text < 0 Or txeValor.Text > 1 Then
 							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
@@ -131,7 +131,7 @@ Partial Friend Class fTelaOpcoes
 				End Select
 			Case 6
 				Select Case liNroOpcao
-					Case 0 To 7, 9, 10, 15, 17, 18, 22, 25, 32, 39, 43 To 45
+					Case 0 To 7, 9, 10, 15, 17, 18, 22, 25, 32, 37, 39, 43 To 45
 						If txeValor.Text < 0 Or txeValor.Text > 1 Then
 							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
@@ -244,7 +244,7 @@ Partial Friend Class fTelaOpcoes
 									End If
 							End Select
 						End With
-					Case 8 To 12, 18
+					Case 8 To 15, 18, 20
 						If txeValor.Text <> 1 And txeValor.Text <> 2 Then
 							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
@@ -286,7 +286,7 @@ Partial Friend Class fTelaOpcoes
 				End Select
 			Case 9
 				Select Case liNroOpcao
-					Case 0, 3, 8 To 13, 20, 24, 27 To 29
+					Case 0, 3, 8 To 13, 19, 20, 22, 24, 26 To 29
 						If txeValor.Text < 0 Or txeValor.Text > 1 Then
 							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
@@ -2090,6 +2090,7 @@ Partial Friend Class fTelaOpcoes
 						.Tipo = vOpcNode(liNroOpcao).Tipo
 						If Not fMontaOpcao Then
 							Unload6(Me)
+							Exit Sub
 						End If
 						' fMontaOpcao refreshes only the field that matches Tipo. The other three
 						' keep whatever Opcao already held.
@@ -2100,6 +2101,7 @@ Partial Friend Class fTelaOpcoes
 						.Salva()
 						If .Retorno = 2 Then
 							Unload6(Me)
+							Exit Sub
 						End If
 					End With
 					' Registra o Audit

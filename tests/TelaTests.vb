@@ -140,11 +140,12 @@ Public Class TelaTests
                      End Sub)
         t.Abre(6, 0, Sub()
                          t.Salva(12, "x")
+                         t.Salva(38, "5")
                      End Sub)
         t.Abre(7, 0, Sub()
                          t.Salva(2, "31022021")
                      End Sub)
-        Assert.Equal({"Crítica|Erro 1033", "Crítica|Erro 168", "Crítica|Erro 1033"}, t.Caixas)
+        Assert.Equal({"Crítica|Erro 1033", "Crítica|Erro 168", "Crítica|Erro 1033", "Crítica|Erro 1033"}, t.Caixas)
         Assert.Equal({"9|1|1||8|0|"}, t.Linhas())
         Assert.DoesNotContain("Nro.: 12", t.Auditoria())
     End Sub
@@ -238,6 +239,8 @@ Public Class TelaTests
                          Assert.True(t.Espera(Function() Not t.Form.Visible))
                      End Sub)
         Assert.StartsWith("Monta Opção|Erro 6", t.Caixas(0))
+        Assert.Empty(t.Linhas())
+        Assert.Equal("", t.Auditoria())
         t.Cn.Execute("DROP TABLE SIS_OPCAO_MODULO")
         Dim fAbriu As Boolean = False
         t.Abre(6, 0, Sub() fAbriu = True)
