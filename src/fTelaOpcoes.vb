@@ -336,8 +336,6 @@ Partial Friend Class fTelaOpcoes
 	End Function
 	
 	Private Sub Form_Load() Handles MyBase.Load
-		Dim lIndice As Short
-		
 		On Error Resume Next
 		' Centres the form on the screen; both sizes are in twips.
 		Me.Top = (VisualBasic6_Support.Screen6.Height - Me.Height) / 2
@@ -1927,8 +1925,6 @@ Partial Friend Class fTelaOpcoes
 	End Sub
 	
 	Private Function fConsiste(ByVal pNroOpcao As Short) As Boolean
-		Dim sMensagem As String
-		
 		' No case sets False, so every option currently passes.
 		fConsiste = False
 		
@@ -1941,8 +1937,6 @@ Partial Friend Class fTelaOpcoes
 	End Function
 	
 	Private Sub sMostraCampo(ByVal pRow As Short)
-		Dim sTipo As String
-		
 		On Error Resume Next
 		
 		' Row 0 is the header, so anything below 1 only hides the editor.
@@ -2012,8 +2006,6 @@ Partial Friend Class fTelaOpcoes
 	End Sub
 	
 	Private Sub grParam_DblClick() Handles grParam.DblClick
-		Dim sTipo As String
-		
 		On Error Resume Next
 		
 		' Any open editor is hidden before a new row is chosen.
@@ -2050,9 +2042,6 @@ Partial Friend Class fTelaOpcoes
 	End Sub
 	
 	Private Sub CRTBAR1_Clicado(ByVal button As VB6Button) Handles CRTBAR1.Clicado
-		Dim sOpcao As String
-		Dim iNroOpcao As Short
-		
 		On Error Resume Next
 		
 		Select Case button.Key
