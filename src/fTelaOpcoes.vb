@@ -43,8 +43,6 @@ Partial Friend Class fTelaOpcoes
 '---------------------------------------------------------------------------------------
 ' Procedure : fCritica
 '---------------------------------------------------------------------------------------
-		Dim lResposta As Short
-		
 		On Error Resume Next
 		fCritica = False
 		Select Case giNroModulo
@@ -60,13 +58,13 @@ Partial Friend Class fTelaOpcoes
 				Select Case liNroOpcao
 					Case 3
 						If txeValor.Text < 0 Or txeValor.Text > 2 Then
-							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case Else
 						If txeValor.Text < 0 Or txeValor.Text > 1 Then
-							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
@@ -75,7 +73,7 @@ Partial Friend Class fTelaOpcoes
 				Select Case liNroOpcao
 					Case 0 To 2
 						If txeValor.Text < 0 Or txeValor.Text > 1 Then
-							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
@@ -84,13 +82,13 @@ Partial Friend Class fTelaOpcoes
 				Select Case liNroOpcao
 					Case 0
 						If Not IsNumeric6(txeValor.Text) Then
-							lResposta = oErro.CR_ExibeErros(168, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(168, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 1 To 10
 						If txeValor.Text < 0 Or txeValor.Text > 1 Then
-							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
@@ -109,13 +107,13 @@ Partial Friend Class fTelaOpcoes
 				Select Case liNroOpcao
 					Case 0, 1, 4, 6, 7, 9, 10
 						If txeValor.Text < 0 Or txeValor.Text > 1 Then
-							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 2, 3, 5, 8, 11, 13, 14
 						If Not IsNumeric6(txeValor.Text) Then
-							lResposta = oErro.CR_ExibeErros(168, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(168, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
@@ -124,7 +122,7 @@ Partial Friend Class fTelaOpcoes
 				Select Case liNroOpcao
 					Case 0
 						If txeValor.Text < 0 Or txeValor.Text > 1 Then
-							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
@@ -133,43 +131,43 @@ Partial Friend Class fTelaOpcoes
 				Select Case liNroOpcao
 					Case 0 To 7, 9, 10, 15, 17, 18, 22, 25, 32, 37, 39, 43 To 45
 						If txeValor.Text < 0 Or txeValor.Text > 1 Then
-							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 13
 						If txeValor.Text < 0 Or txeValor.Text > 2 Then
-							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 8, 19, 30, 35, 40
 						If txeValor.Text <> 1 And txeValor.Text <> 2 Then
-							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 11, 16, 24, 26, 27, 29, 33, 34
 						If Not IsNumeric6(txeValor.Text) Then
-							lResposta = oErro.CR_ExibeErros(168, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(168, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 20
 						If txeValor.Text <> 1 And txeValor.Text <> 2 And txeValor.Text <> 3 And txeValor.Text <> 4 Then
-							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 36
 						If Not IsNumeric6(txeValor.Text) Then
-							lResposta = oErro.CR_ExibeErros(168, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(168, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 						' The value must be numeric first, then within 0 to 120 inclusive.
 						If txeValor.Text < 0 Or txeValor.Text > 120 Then
-							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
@@ -182,7 +180,7 @@ Partial Friend Class fTelaOpcoes
 				Select Case liNroOpcao
 					Case 0
 						If txeValor.Text <> 1 And txeValor.Text <> 2 Then
-							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
@@ -191,32 +189,32 @@ Partial Friend Class fTelaOpcoes
 							' An empty value is accepted. Otherwise FormattedText is checked so
 							' the date keeps its separators.
 							If Not IsDate6(txeValor.FormattedText) Then
-								lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+								Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 								txeValor.SetFocus()
 								Exit Function
 							End If
 						End If
 					Case 2
 						If txeValor.Text <> 1 And txeValor.Text <> 2 Then
-							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 3
 						If txeValor.Text <> 1 And txeValor.Text <> 2 Then
-							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 4, 5
 						If txeValor.Text <> 1 And txeValor.Text <> 2 Then
-							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 7
 						If txeValor.Text <> 1 And txeValor.Text <> 2 Then
-							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
@@ -231,14 +229,14 @@ Partial Friend Class fTelaOpcoes
 								Case 0
 									If .ValorInt = 1 And txeValor.Text = 2 Then
 										'   Não permite habilitar Contabilização de Provisão de Férias
-										lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+										Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 										txeValor.SetFocus()
 										Exit Function
 									End If
 								Case 1
 									If txeValor.Text = 2 Then
 										'   Não permite definir modo de transferência, pois o controle de módulos não está habilitado
-										lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+										Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 										txeValor.SetFocus()
 										Exit Function
 									End If
@@ -246,13 +244,13 @@ Partial Friend Class fTelaOpcoes
 						End With
 					Case 8 To 15, 18, 20
 						If txeValor.Text <> 1 And txeValor.Text <> 2 Then
-							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 19 To 21
 						If Not IsNumeric6(txeValor.Text) Then
-							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
@@ -261,25 +259,25 @@ Partial Friend Class fTelaOpcoes
 				Select Case liNroOpcao
 					Case 0
 						If txeValor.Text < 0 Or txeValor.Text > 2 Then
-							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 1
 						If txeValor.Text < 0 Or txeValor.Text > 1 Then
-							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 2
 						If Not IsNumeric6(txeValor.Text) Then
-							lResposta = oErro.CR_ExibeErros(168, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(168, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 3
 						If txeValor.Text < 0 Or txeValor.Text > 1 Then
-							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
@@ -288,27 +286,27 @@ Partial Friend Class fTelaOpcoes
 				Select Case liNroOpcao
 					Case 0, 3, 8 To 13, 19, 20, 22, 24, 26 To 29
 						If txeValor.Text < 0 Or txeValor.Text > 1 Then
-							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 1
 						' The allowed range is 6 to 10 inclusive.
 						If txeValor.Text < 6 Or txeValor.Text > 10 Then
-							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 2, 4 To 7
 						' The allowed range is 0 to 99. fMostraTela shows 0 as "0 - Desativado".
 						If txeValor.Text < 0 Or txeValor.Text > 99 Then
-							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 14, 17
 						If Not IsNumeric6(txeValor.Text) Then
-							lResposta = oErro.CR_ExibeErros(168, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(168, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
@@ -317,7 +315,7 @@ Partial Friend Class fTelaOpcoes
 				Select Case liNroOpcao
 					Case 0 To 2
 						If Not IsNumeric6(txeValor.Text) Then
-							lResposta = oErro.CR_ExibeErros(168, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(168, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
@@ -326,7 +324,7 @@ Partial Friend Class fTelaOpcoes
 				Select Case liNroOpcao
 					Case 0
 						If txeValor.Text < 1 Or txeValor.Text > 3 Then
-							lResposta = oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
