@@ -58,13 +58,13 @@ Partial Friend Class fTelaOpcoes
 				Select Case liNroOpcao
 					Case 3
 						If txeValor.Text < 0 Or txeValor.Text > 2 Then
-							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case Else
 						If txeValor.Text < 0 Or txeValor.Text > 1 Then
-							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
@@ -73,7 +73,7 @@ Partial Friend Class fTelaOpcoes
 				Select Case liNroOpcao
 					Case 0 To 2
 						If txeValor.Text < 0 Or txeValor.Text > 1 Then
-							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
@@ -82,13 +82,13 @@ Partial Friend Class fTelaOpcoes
 				Select Case liNroOpcao
 					Case 0
 						If Not IsNumeric6(txeValor.Text) Then
-							Call oErro.CR_ExibeErros(168, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(168, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 1 To 10
 						If txeValor.Text < 0 Or txeValor.Text > 1 Then
-							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
@@ -107,13 +107,13 @@ Partial Friend Class fTelaOpcoes
 				Select Case liNroOpcao
 					Case 0, 1, 4, 6, 7, 9, 10
 						If txeValor.Text < 0 Or txeValor.Text > 1 Then
-							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 2, 3, 5, 8, 11, 13, 14
 						If Not IsNumeric6(txeValor.Text) Then
-							Call oErro.CR_ExibeErros(168, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(168, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
@@ -122,7 +122,7 @@ Partial Friend Class fTelaOpcoes
 				Select Case liNroOpcao
 					Case 0
 						If txeValor.Text < 0 Or txeValor.Text > 1 Then
-							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
@@ -131,43 +131,43 @@ Partial Friend Class fTelaOpcoes
 				Select Case liNroOpcao
 					Case 0 To 7, 9, 10, 15, 17, 18, 22, 25, 32, 37, 39, 43 To 45
 						If txeValor.Text < 0 Or txeValor.Text > 1 Then
-							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 13
 						If txeValor.Text < 0 Or txeValor.Text > 2 Then
-							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 8, 19, 30, 35, 40
 						If txeValor.Text <> 1 And txeValor.Text <> 2 Then
-							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 11, 16, 24, 26, 27, 29, 33, 34
 						If Not IsNumeric6(txeValor.Text) Then
-							Call oErro.CR_ExibeErros(168, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(168, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 20
 						If txeValor.Text <> 1 And txeValor.Text <> 2 And txeValor.Text <> 3 And txeValor.Text <> 4 Then
-							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 36
 						If Not IsNumeric6(txeValor.Text) Then
-							Call oErro.CR_ExibeErros(168, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(168, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 						' The value must be numeric first, then within 0 to 120 inclusive.
 						If txeValor.Text < 0 Or txeValor.Text > 120 Then
-							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
@@ -180,7 +180,7 @@ Partial Friend Class fTelaOpcoes
 				Select Case liNroOpcao
 					Case 0
 						If txeValor.Text <> 1 And txeValor.Text <> 2 Then
-							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
@@ -189,32 +189,32 @@ Partial Friend Class fTelaOpcoes
 							' An empty value is accepted. Otherwise FormattedText is checked so
 							' the date keeps its separators.
 							If Not IsDate6(txeValor.FormattedText) Then
-								Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+								Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 								txeValor.SetFocus()
 								Exit Function
 							End If
 						End If
 					Case 2
 						If txeValor.Text <> 1 And txeValor.Text <> 2 Then
-							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 3
 						If txeValor.Text <> 1 And txeValor.Text <> 2 Then
-							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 4, 5
 						If txeValor.Text <> 1 And txeValor.Text <> 2 Then
-							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 7
 						If txeValor.Text <> 1 And txeValor.Text <> 2 Then
-							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
@@ -229,14 +229,14 @@ Partial Friend Class fTelaOpcoes
 								Case 0
 									If .ValorInt = 1 And txeValor.Text = 2 Then
 										'   Não permite habilitar Contabilização de Provisão de Férias
-										Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+										Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 										txeValor.SetFocus()
 										Exit Function
 									End If
 								Case 1
 									If txeValor.Text = 2 Then
 										'   Não permite definir modo de transferência, pois o controle de módulos não está habilitado
-										Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+										Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 										txeValor.SetFocus()
 										Exit Function
 									End If
@@ -244,13 +244,13 @@ Partial Friend Class fTelaOpcoes
 						End With
 					Case 8 To 15, 18, 20
 						If txeValor.Text <> 1 And txeValor.Text <> 2 Then
-							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 19 To 21
 						If Not IsNumeric6(txeValor.Text) Then
-							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
@@ -259,25 +259,25 @@ Partial Friend Class fTelaOpcoes
 				Select Case liNroOpcao
 					Case 0
 						If txeValor.Text < 0 Or txeValor.Text > 2 Then
-							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 1
 						If txeValor.Text < 0 Or txeValor.Text > 1 Then
-							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 2
 						If Not IsNumeric6(txeValor.Text) Then
-							Call oErro.CR_ExibeErros(168, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(168, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 3
 						If txeValor.Text < 0 Or txeValor.Text > 1 Then
-							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
@@ -286,27 +286,27 @@ Partial Friend Class fTelaOpcoes
 				Select Case liNroOpcao
 					Case 0, 3, 8 To 13, 19, 20, 22, 24, 26 To 29
 						If txeValor.Text < 0 Or txeValor.Text > 1 Then
-							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 1
 						' The allowed range is 6 to 10 inclusive.
 						If txeValor.Text < 6 Or txeValor.Text > 10 Then
-							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 2, 4 To 7
 						' The allowed range is 0 to 99. fMostraTela shows 0 as "0 - Desativado".
 						If txeValor.Text < 0 Or txeValor.Text > 99 Then
-							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
 					Case 14, 17
 						If Not IsNumeric6(txeValor.Text) Then
-							Call oErro.CR_ExibeErros(168, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(168, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
@@ -315,7 +315,7 @@ Partial Friend Class fTelaOpcoes
 				Select Case liNroOpcao
 					Case 0 To 2
 						If Not IsNumeric6(txeValor.Text) Then
-							Call oErro.CR_ExibeErros(168, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(168, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
@@ -324,7 +324,7 @@ Partial Friend Class fTelaOpcoes
 				Select Case liNroOpcao
 					Case 0
 						If txeValor.Text < 1 Or txeValor.Text > 3 Then
-							Call oErro.CR_ExibeErros(1033, "", 16, "Crítica", 1)
+							Call oErro.CR_ExibeErros(1033, "", MsgBoxStyle.Critical, "Crítica", 1)
 							txeValor.SetFocus()
 							Exit Function
 						End If
@@ -1705,7 +1705,7 @@ Partial Friend Class fTelaOpcoes
 			' loop test, so a set with no records leaves the defaults in place.
 			Select Case .Retorno
 				Case 2
-					Call oErro.CR_ExibeErros(.CodErro, .MsgErro, 16, "Busca Opções", .Tipo)
+					Call oErro.CR_ExibeErros(.CodErro, .MsgErro, MsgBoxStyle.Critical, "Busca Opções", .Tipo)
 					gfResultado = False
 					GoTo fMostraTela_Exit
 				Case Else
@@ -1866,7 +1866,7 @@ Partial Friend Class fTelaOpcoes
 
 	fMostraTela_Erro:
 		gfResultado = False
-		Call oErro.CR_ExibeErros(Err.Number, Err.Description, 16, ssError, 0)
+		Call oErro.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, ssError, 0)
 		Resume fMostraTela_Exit
 		Resume
 	End Function
@@ -2134,7 +2134,7 @@ Partial Friend Class fTelaOpcoes
 		Exit Function
 		
 	fMontaOpcao_Erro:
-		Call oErro.CR_ExibeErros(Err.Number, Err.Description, 16, "Monta Opção", 0)
+		Call oErro.CR_ExibeErros(Err.Number, Err.Description, MsgBoxStyle.Critical, "Monta Opção", 0)
 		Exit Function
 		
 	End Function
@@ -2170,7 +2170,7 @@ Partial Friend Class fTelaOpcoes
 					' ClipText leaves out mask literals, so a field holding only literals counts
 					' as blank.
 					If Trim(txeValor.ClipText) = "" Then
-						Call oErro.CR_ExibeErros(667, "", 16, "Crítica", 1)
+						Call oErro.CR_ExibeErros(667, "", MsgBoxStyle.Critical, "Crítica", 1)
 						txeValor.SetFocus()
 						Exit Sub
 					Else
@@ -2178,7 +2178,7 @@ Partial Friend Class fTelaOpcoes
 					End If
 				Case 1
 					If Not IsNumeric6(txeValor.Text) Then
-						Call oErro.CR_ExibeErros(168, "", 16, "Crítica", 1)
+						Call oErro.CR_ExibeErros(168, "", MsgBoxStyle.Critical, "Crítica", 1)
 						txeValor.SetFocus()
 						Exit Sub
 					Else
@@ -2186,7 +2186,7 @@ Partial Friend Class fTelaOpcoes
 					End If
 				Case 2
 					If Not IsNumeric6(txeValor.Text) Then
-						Call oErro.CR_ExibeErros(168, "", 16, "Crítica", 1)
+						Call oErro.CR_ExibeErros(168, "", MsgBoxStyle.Critical, "Crítica", 1)
 						txeValor.SetFocus()
 						Exit Sub
 					Else
@@ -2194,7 +2194,7 @@ Partial Friend Class fTelaOpcoes
 					End If
 				Case 3
 					If Not oDll.CR_fIsDate(txeValor.FormattedText) Then
-						Call oErro.CR_ExibeErros(22, "", 16, "Crítica", 1)
+						Call oErro.CR_ExibeErros(22, "", MsgBoxStyle.Critical, "Crítica", 1)
 						txeValor.SetFocus()
 						Exit Sub
 					Else
