@@ -1731,11 +1731,11 @@ Partial Friend Class fTelaOpcoes
 			.ColAlignment(1) = 2
 			' Tipo 3 is a date, 2 a decimal with two places, 1 an integer, and anything else a
 			' string. fMontaOpcao uses the same codes when saving.
-			If oOpcMod.Tipo = 3 Then
+			If oOpcMod.Tipo = D_DATE Then
 				sData = Format6(oOpcMod.ValorData, "dd/mm/yyyy", 0, 0)
-			ElseIf oOpcMod.Tipo = 2 Then
+			ElseIf oOpcMod.Tipo = D_CURRENCY Then
 				sData = Format6(oOpcMod.ValorDec, "#,##0.00", 0, 0)
-			ElseIf oOpcMod.Tipo = 1 Then
+			ElseIf oOpcMod.Tipo = D_INTEGER Then
 				sData = oOpcMod.ValorInt
 			Else
 				sData = oOpcMod.ValorString
@@ -2111,13 +2111,13 @@ Partial Friend Class fTelaOpcoes
 		fMontaOpcao = False
 		With Opcao
 			' Tipo codes match those used in fMostraTela.
-			If vOpcNode(liNroOpcao).Tipo = 0 Then
+			If vOpcNode(liNroOpcao).Tipo = D_STRING Then
 				.ValorString = txeValor.Text
-			ElseIf vOpcNode(liNroOpcao).Tipo = 1 Then
+			ElseIf vOpcNode(liNroOpcao).Tipo = D_INTEGER Then
 				' CShort accepts only -32768 to 32767. A larger value or a non-number goes to
 				' fMontaOpcao_Erro and returns False, and SALVA then unloads the form.
 				.ValorInt = CShort(txeValor.Text)
-			ElseIf vOpcNode(liNroOpcao).Tipo = 2 Then
+			ElseIf vOpcNode(liNroOpcao).Tipo = D_CURRENCY Then
 				.ValorDec = CDbl(txeValor.Text)
 			Else
 				If Trim(txeValor.Text) = "" Then
@@ -2149,10 +2149,10 @@ Partial Friend Class fTelaOpcoes
 	
 	Private Sub txeValor_KeyDown(ByRef KeyCode As Short, ByRef Shift As Short) Handles txeValor.KeyDown
 		' KeyCode is set to 0 so the arrow key is not also handled by the masked box.
-		If KeyCode = 40 Then ' Seta para baixo
+		If KeyCode = Keys.Down Then ' Seta para baixo
 			Call sMostraCampo(liRow + 1)
 			KeyCode = 0
-		ElseIf KeyCode = 38 Then
+		ElseIf KeyCode = Keys.Up Then
 			Call sMostraCampo(liRow - 1)
 			KeyCode = 0
 		End If
@@ -2166,7 +2166,7 @@ Partial Friend Class fTelaOpcoes
 		If KeyAscii = 13 Then ' Enter
 			KeyAscii = 0
 			Select Case vOpcNode(liNroOpcao).Tipo
-				Case 0
+				Case D_STRING
 					' ClipText leaves out mask literals, so a field holding only literals counts
 					' as blank.
 					If Trim(txeValor.ClipText) = "" Then
@@ -2176,7 +2176,7 @@ Partial Friend Class fTelaOpcoes
 					Else
 						grParam.Text = txeValor.Text
 					End If
-				Case 1
+				Case D_INTEGER
 					If Not IsNumeric6(txeValor.Text) Then
 						Call oErro.CR_ExibeErros(168, "", MsgBoxStyle.Critical, "Crítica", 1)
 						txeValor.SetFocus()
@@ -2184,7 +2184,7 @@ Partial Friend Class fTelaOpcoes
 					Else
 						grParam.Text = txeValor.Text
 					End If
-				Case 2
+				Case D_CURRENCY
 					If Not IsNumeric6(txeValor.Text) Then
 						Call oErro.CR_ExibeErros(168, "", MsgBoxStyle.Critical, "Crítica", 1)
 						txeValor.SetFocus()
@@ -2192,7 +2192,7 @@ Partial Friend Class fTelaOpcoes
 					Else
 						grParam.Text = Format6(txeValor.Text, "#,##0.00", 0, 0)
 					End If
-				Case 3
+				Case D_DATE
 					If Not oDll.CR_fIsDate(txeValor.FormattedText) Then
 						Call oErro.CR_ExibeErros(22, "", MsgBoxStyle.Critical, "Crítica", 1)
 						txeValor.SetFocus()
@@ -2202,11 +2202,11 @@ Partial Friend Class fTelaOpcoes
 						grParam.Text = Format6(txeValor.FormattedText, "dd/mm/yyyy", 0, 0)
 					End If
 			End Select
-		ElseIf KeyAscii = 46 And vOpcNode(liNroOpcao).Tipo = 2 Then
+		ElseIf KeyAscii = 46 And vOpcNode(liNroOpcao).Tipo = D_CURRENCY Then
 			' Typing "." in a decimal option inserts ",", the decimal separator seen in the "0,00"
 			' defaults and the "#,##0.00" format.
 			KeyAscii = 44
-		ElseIf KeyAscii = 27 And vOpcNode(liNroOpcao).Tipo = 2 Then
+		ElseIf KeyAscii = 27 And vOpcNode(liNroOpcao).Tipo = D_CURRENCY Then
 			' Escape hides the editor only for decimal options.
 			txeValor.Visible = False
 			KeyAscii = 0
