@@ -382,8 +382,8 @@ Partial Friend Class fTelaOpcoes
 ' Procedure : fMostraTela
 ' Purpose   : Monta a tela do módulo em questão
 '---------------------------------------------------------------------------------------
-		Dim sData As String
 		Dim sValor As String
+		Dim sMarca As String
 		Dim ssError As String
 		Dim iNroOpcao As Short
 		
@@ -1721,72 +1721,72 @@ Partial Friend Class fTelaOpcoes
 			.Col = 1
 			' Acesso 0 options get "(*)" to mark them as editable only at giUserNivel 0.
 			If vOpcNode(oOpcMod.NroOpcao).Acesso = 0 Then
-				sValor = "(*)"
+				sMarca = "(*)"
 			Else
-				sValor = ""
+				sMarca = ""
 			End If
 			.ColAlignment(1) = 2
-			.Text = sValor & vOpcNode(oOpcMod.NroOpcao).NomeOpcao
+			.Text = sMarca & vOpcNode(oOpcMod.NroOpcao).NomeOpcao
 			.Col = 2
 			.ColAlignment(1) = 2
 			' Tipo 3 is a date, 2 a decimal with two places, 1 an integer, and anything else a
 			' string. fMontaOpcao uses the same codes when saving.
 			If oOpcMod.Tipo = D_DATE Then
-				sData = Format6(oOpcMod.ValorData, "dd/mm/yyyy", 0, 0)
+				sValor = Format6(oOpcMod.ValorData, "dd/mm/yyyy", 0, 0)
 			ElseIf oOpcMod.Tipo = D_CURRENCY Then
-				sData = Format6(oOpcMod.ValorDec, "#,##0.00", 0, 0)
+				sValor = Format6(oOpcMod.ValorDec, "#,##0.00", 0, 0)
 			ElseIf oOpcMod.Tipo = D_INTEGER Then
-				sData = oOpcMod.ValorInt
+				sValor = oOpcMod.ValorInt
 			Else
-				sData = oOpcMod.ValorString
+				sValor = oOpcMod.ValorString
 			End If
 			' Valor keeps the string form of the stored value for this option.
-			vOpcNode(oOpcMod.NroOpcao).Valor = sData
+			vOpcNode(oOpcMod.NroOpcao).Valor = sValor
 			Select Case oOpcMod.NroModulo
 
 				Case 1
 					' Opcoes is indexed by the stored value, so that value must be a valid index
 					' into the option's list. An error here jumps to fMostraTela_Erro, and the
 					' load returns False.
-					.Text = sData & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sData)
+					.Text = sValor & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sValor)
 
 				Case 2
 					Select Case oOpcMod.NroOpcao
 						Case 0, 1
-							.Text = sData & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sData)
+							.Text = sValor & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sValor)
 						Case 2
-							.Text = sData & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sData)
+							.Text = sValor & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sValor)
 					End Select
 				Case 3
 					Select Case oOpcMod.NroOpcao
 						Case 0
-							.Text = sData
+							.Text = sValor
 						Case 1 To 10
-							.Text = sData & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sData)
+							.Text = sValor & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sValor)
 					End Select
 				Case 4
 					Select Case oOpcMod.NroOpcao
 						Case 0, 1, 4, 6, 7, 9, 10
-							.Text = sData & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sData)
+							.Text = sValor & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sValor)
 						Case 2, 3, 5, 8, 11, 13, 14
-							.Text = CShort(sData)
+							.Text = CShort(sValor)
 						Case 12
-							.Text = sData
+							.Text = sValor
 					End Select
 				Case 6
 					Select Case oOpcMod.NroOpcao
 						Case 0, 1, 2, 3, 4, 5, 6, 7, 9, 10, 15, 17, 18, 22, 25, 32, 37, 39, 43 To 45
-							.Text = sData & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sData)
+							.Text = sValor & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sValor)
 						Case 13, 17, 18, 19, 30, 35
-							.Text = sData & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sData)
+							.Text = sValor & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sValor)
 						Case 8, 19, 30, 35, 40
-							.Text = sData & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sData)
+							.Text = sValor & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sValor)
 						Case 11
-							.Text = CShort(sData)
+							.Text = CShort(sValor)
 						Case 12, 14, 16, 21, 23, 24, 26, 27, 28, 29, 31, 33, 34, 36, 38, 42
-							.Text = sData
+							.Text = sValor
 						Case 20
-							.Text = sData & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sData)
+							.Text = sValor & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sValor)
 						' Index 41 is never shown, matching fCritica, which clears it before
 						' saving.
 						Case 41
@@ -1795,20 +1795,20 @@ Partial Friend Class fTelaOpcoes
 				Case 7
 					Select Case oOpcMod.NroOpcao
 						Case 0
-							.Text = sData & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sData)
+							.Text = sValor & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sValor)
 						Case 1, 16, 17, 19, 21
-							.Text = sData
+							.Text = sValor
 						Case 6
-							.Text = sData
+							.Text = sValor
 						Case 2 To 5, 7 To 15, 18, 20
-							.Text = sData & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sData)
+							.Text = sValor & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sValor)
 					End Select
 				Case 8
 					Select Case oOpcMod.NroOpcao
 						Case 0, 1, 3
-							.Text = sData & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sData)
+							.Text = sValor & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sValor)
 						Case 2
-							.Text = CShort(sData)
+							.Text = CShort(sValor)
 					End Select
 				Case 9
 					Select Case oOpcMod.NroOpcao
@@ -1817,28 +1817,28 @@ Partial Friend Class fTelaOpcoes
 							' default and the fact that it cannot be edited.
 							.Text = "1 - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(1)
 						Case 3, 8 To 13, 19, 20, 22, 24, 26 To 29
-							.Text = sData & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sData)
+							.Text = sValor & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sValor)
 						Case 1
-							.Text = sData
+							.Text = sValor
 						Case 2, 4 To 7
 							' A zero shows "Desativado", the same marking the defaults use.
-							If CShort(sData) = 0 Then
-								.Text = sData & " - Desativado"
+							If CShort(sValor) = 0 Then
+								.Text = sValor & " - Desativado"
 							Else
-								.Text = sData
+								.Text = sValor
 							End If
 						Case 14 To 18, 21, 23, 25
-							.Text = sData
+							.Text = sValor
 					End Select
 				Case 17
 					Select Case oOpcMod.NroOpcao
 						Case 0 To 6
-							.Text = sData
+							.Text = sValor
 					End Select
 				Case 19
 					Select Case oOpcMod.NroOpcao
 						Case 0
-							.Text = sData & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sData)
+							.Text = sValor & " - " & vOpcNode(oOpcMod.NroOpcao).Opcoes(sValor)
 					End Select
 			End Select
 		End With
