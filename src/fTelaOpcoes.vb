@@ -1972,10 +1972,10 @@ Partial Friend Class fTelaOpcoes
 						lnCelTop = PointToClient(loc).Y * 15
 						' The editor starts just right of the "#" and name columns: 450 + 3800 +
 						' 55 = 4305 twips.
-						lnCelLeft = CSng(.ColWidth(0) + .ColWidth(1) + 55)
+						lnCelLeft = .ColWidth(0) + .ColWidth(1) + 55
 						
 						With txeValor
-							.Width = CSng(grParam.ColWidth(liCol))
+							.Width = grParam.ColWidth(liCol)
 							
 							.Move(lnCelLeft, lnCelTop, Single.MinValue, Single.MinValue)
 							
