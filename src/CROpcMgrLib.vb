@@ -238,7 +238,7 @@ Module CROpcMgrLib
                 vOpcNode(0).Comentario = "Limita a informação ao valor deste parâmetro (n,nn)"
                 vOpcNode(0).Opcoes(0) = "Valor informado"
                 vOpcNode(0).Opcoes(1) = "0"
-                vOpcNode(0).Default = "0"
+                vOpcNode(0).Default = CHAR_0
 
                 vOpcNode(1).NomeOpcao = "Distribuição considera pontos Min e Max"
                 vOpcNode(1).Mascara = "#"
@@ -836,7 +836,7 @@ Module CROpcMgrLib
                 vOpcNode(16).Comentario = vOpcNode(16).Comentario & " próprias do TRCT."
                 vOpcNode(16).Opcoes(0) = "Valor informado"
                 vOpcNode(16).Opcoes(1) = "0"
-                vOpcNode(16).Default = "0"
+                vOpcNode(16).Default = CHAR_0
 
                 vOpcNode(17).NomeOpcao = "Rateio proj./ativ. precedido por rateio por lotação"
                 vOpcNode(17).Mascara = "#"
@@ -1594,12 +1594,12 @@ Module CROpcMgrLib
                 vOpcNode(0).Tipo = D_INTEGER
                 vOpcNode(0).Tamanho = 1
                 vOpcNode(0).Acesso = 1
-                ' Three choices, 0 to 2. The literal default "0" selects Desabilitado.
+                ' Three choices, 0 to 2. The default, 0, selects Desabilitado.
                 vOpcNode(0).Comentario = "0-Desabilitado, 1-Habilitado, 2-Concluído"
                 vOpcNode(0).Opcoes(0) = "Desabilitado"
                 vOpcNode(0).Opcoes(1) = "Habilitado"
                 vOpcNode(0).Opcoes(2) = "Concluído"
-                vOpcNode(0).Default = "0"
+                vOpcNode(0).Default = CHAR_0
 
                 vOpcNode(1).NomeOpcao = "Curso organizado por Discip. ou Prog.(Padrão)"
                 vOpcNode(1).Mascara = "#"
@@ -1687,7 +1687,7 @@ Module CROpcMgrLib
                 vOpcNode(2).Comentario = vOpcNode(2).Comentario & " o controle indefinidamente."
                 vOpcNode(2).Opcoes(0) = "0"
                 vOpcNode(2).Opcoes(1) = ""
-                vOpcNode(2).Default = "0"
+                vOpcNode(2).Default = CHAR_0
 
                 'usuário de controle
                 vOpcNode(3).NomeOpcao = "Usuário de Controle"
@@ -1714,7 +1714,7 @@ Module CROpcMgrLib
                 vOpcNode(4).Comentario = vOpcNode(4).Comentario & " são permitidas antes do usuário ser bloqueado."
                 vOpcNode(4).Opcoes(0) = "0"
                 vOpcNode(4).Opcoes(1) = ""
-                vOpcNode(4).Default = "0"
+                vOpcNode(4).Default = CHAR_0
 
                 vOpcNode(5).NomeOpcao = "Controle do Nro. de Acessos Simultâneos"
                 vOpcNode(5).Mascara = "##"
@@ -1724,7 +1724,7 @@ Module CROpcMgrLib
                 vOpcNode(5).Comentario = "Valor entre 0 e 99, '0' não efetua controle de acessos simultâneos a outras estações de trabalho."
                 vOpcNode(5).Opcoes(0) = "0"
                 vOpcNode(5).Opcoes(1) = ""
-                vOpcNode(5).Default = "0"
+                vOpcNode(5).Default = CHAR_0
 
                 vOpcNode(6).NomeOpcao = "Controle do Tempo Máximo de Inatividade"
                 vOpcNode(6).Mascara = "##"
@@ -1739,7 +1739,7 @@ Module CROpcMgrLib
                 vOpcNode(6).Comentario = vOpcNode(6).Comentario & " o usuário deverá redigitar a senha para liberar o módulo."
                 vOpcNode(6).Opcoes(0) = "0"
                 vOpcNode(6).Opcoes(1) = ""
-                vOpcNode(6).Default = "0"
+                vOpcNode(6).Default = CHAR_0
 
                 vOpcNode(7).NomeOpcao = "Controle do Tempo Máximo sem Acesso"
                 vOpcNode(7).Mascara = "##"
@@ -1754,7 +1754,7 @@ Module CROpcMgrLib
                 vOpcNode(7).Comentario = vOpcNode(7).Comentario & " é bloqueado, necessitando da intervenção dos administradores do sistema."
                 vOpcNode(7).Opcoes(0) = "0"
                 vOpcNode(7).Opcoes(1) = ""
-                vOpcNode(7).Default = "0"
+                vOpcNode(7).Default = CHAR_0
 
                 'complexidade da senha
                 vOpcNode(8).NomeOpcao = "Complexidade da Senha"
@@ -1845,7 +1845,7 @@ Module CROpcMgrLib
                 vOpcNode(14).Comentario = vOpcNode(14).Comentario & "valor informado no formato (n,nn)."
                 vOpcNode(14).Opcoes(0) = "Valor informado"
                 vOpcNode(14).Opcoes(1) = "0"
-                vOpcNode(14).Default = "0"
+                vOpcNode(14).Default = CHAR_0
 
                 'Rubricas alvo de movimento no prazo fixadas pela PF
                 vOpcNode(15).NomeOpcao = "Rubricas Controladas para Avisos e Alertas"
@@ -1888,7 +1888,7 @@ Module CROpcMgrLib
                 vOpcNode(17).Comentario = vOpcNode(17).Comentario & " férias programadas ocorrer a um número de dias inferior ao informado neste parâmetro."
                 vOpcNode(17).Opcoes(0) = "Valor informado"
                 vOpcNode(17).Opcoes(1) = "0"
-                vOpcNode(17).Default = "0"
+                vOpcNode(17).Default = CHAR_0
 
                 'Usuário Executor das Alertas
                 vOpcNode(18).NomeOpcao = "Código do Usuário Destinatário dos Alertas"
@@ -2064,7 +2064,7 @@ Module CROpcMgrLib
                 vOpcNode(0).Comentario = vOpcNode(0).Comentario & " 2,5%(por cento) por exemplo, deve ser informado 2,5."
                 vOpcNode(0).Opcoes(0) = "Valor informado"
                 vOpcNode(0).Opcoes(1) = "0"
-                vOpcNode(0).Default = "0"
+                vOpcNode(0).Default = CHAR_0
 
                 vOpcNode(1).NomeOpcao = "Dias de antecedência para vencimendo dos prazos dos processos"
                 vOpcNode(1).Mascara = ""
@@ -2075,7 +2075,7 @@ Module CROpcMgrLib
                 vOpcNode(1).Comentario = vOpcNode(1).Comentario
                 vOpcNode(1).Opcoes(0) = "Valor informado"
                 vOpcNode(1).Opcoes(1) = "0"
-                vOpcNode(1).Default = "0"
+                vOpcNode(1).Default = CHAR_0
 
                 vOpcNode(2).NomeOpcao = "Dias de antecedência para vencto. das audiências"
                 vOpcNode(2).Mascara = ""
@@ -2086,7 +2086,7 @@ Module CROpcMgrLib
                 vOpcNode(2).Comentario = vOpcNode(2).Comentario
                 vOpcNode(2).Opcoes(0) = "Valor informado"
                 vOpcNode(2).Opcoes(1) = "0"
-                vOpcNode(2).Default = "0"
+                vOpcNode(2).Default = CHAR_0
 
                 vOpcNode(3).NomeOpcao = "E-mail do responsável das audiências"
                 vOpcNode(3).Mascara = ""
@@ -2102,7 +2102,7 @@ Module CROpcMgrLib
                 vOpcNode(3).Comentario = vOpcNode(3).Comentario & " entre os e-mail´s e ao términdo desta linha."
                 vOpcNode(3).Opcoes(0) = "Conteúdo informado"
                 vOpcNode(3).Opcoes(1) = "0"
-                vOpcNode(3).Default = "0"
+                vOpcNode(3).Default = CHAR_0
 
                 vOpcNode(4).NomeOpcao = "Informe e-mail adicional de resp. pelas audiências"
                 vOpcNode(4).Mascara = ""
@@ -2113,7 +2113,7 @@ Module CROpcMgrLib
                 vOpcNode(4).Comentario = vOpcNode(4).Comentario & " caso seja necessário."
                 vOpcNode(4).Opcoes(0) = "Conteúdo informado"
                 vOpcNode(4).Opcoes(1) = "0"
-                vOpcNode(4).Default = "0"
+                vOpcNode(4).Default = CHAR_0
 
                 ' Entries 4, 5 and 6 share the same label. Only their position tells them apart,
                 ' so their order must not change.
@@ -2126,7 +2126,7 @@ Module CROpcMgrLib
                 vOpcNode(5).Comentario = vOpcNode(5).Comentario & " caso seja necessário."
                 vOpcNode(5).Opcoes(0) = "Conteúdo informado"
                 vOpcNode(5).Opcoes(1) = "0"
-                vOpcNode(5).Default = "0"
+                vOpcNode(5).Default = CHAR_0
 
                 vOpcNode(6).NomeOpcao = "Informe e-mail adicional de resp. pelas audiências"
                 vOpcNode(6).Mascara = ""
@@ -2137,7 +2137,7 @@ Module CROpcMgrLib
                 vOpcNode(6).Comentario = vOpcNode(6).Comentario & " caso seja necessário."
                 vOpcNode(6).Opcoes(0) = "Conteúdo informado"
                 vOpcNode(6).Opcoes(1) = "0"
-                vOpcNode(6).Default = "0"
+                vOpcNode(6).Default = CHAR_0
 
             Case 19 'Importações
                 ' Only entry 0 exists for Importações, matching the upper bound given here.
