@@ -391,8 +391,8 @@ Namespace VBLibrary
         Public WriteOnly Property HighLight As MSFlexGridLib.HighLightSettings
             Set(ByVal value As MSFlexGridLib.HighLightSettings)
                 With mGrade.DefaultCellStyle
-                    .SelectionBackColor = If(value = 0, .BackColor, SystemColors.Highlight)
-                    .SelectionForeColor = If(value = 0, .ForeColor, SystemColors.HighlightText)
+                    .SelectionBackColor = If(value = MSFlexGridLib.HighLightSettings.flexHighlightNever, .BackColor, SystemColors.Highlight)
+                    .SelectionForeColor = If(value = MSFlexGridLib.HighLightSettings.flexHighlightNever, .ForeColor, SystemColors.HighlightText)
                 End With
             End Set
         End Property
