@@ -528,11 +528,11 @@ Namespace VBLibrary
         End Property
 
         ''' <summary>Twips; Single.MinValue leaves that value as it is.</summary>
-        Public Shadows Sub Move(ByVal sEsquerda As Single, ByVal sAlto As Single, ByVal sLargura As Single, ByVal sAltura As Single)
-            If sEsquerda <> Single.MinValue Then MyBase.Left = Pixels(sEsquerda)
-            If sAlto <> Single.MinValue Then MyBase.Top = Pixels(sAlto)
-            If sLargura <> Single.MinValue Then MyBase.Width = Pixels(sLargura)
-            If sAltura <> Single.MinValue Then MyBase.Height = Pixels(sAltura)
+        Public Shadows Sub Move(ByVal nEsquerda As Single, ByVal nTopo As Single, ByVal nLargura As Single, ByVal nAltura As Single)
+            If nEsquerda <> Single.MinValue Then MyBase.Left = Pixels(nEsquerda)
+            If nTopo <> Single.MinValue Then MyBase.Top = Pixels(nTopo)
+            If nLargura <> Single.MinValue Then MyBase.Width = Pixels(nLargura)
+            If nAltura <> Single.MinValue Then MyBase.Height = Pixels(nAltura)
         End Sub
 
         Public Property SelStart As Integer
