@@ -1,7 +1,7 @@
 Imports VBLibrary
 Imports Xunit
 
-''' <summary>oOpcModulo as the screen calls it: the rows of SIS_OPCAO_MODULO (job 8).</summary>
+''' <summary>oOpcModulo as the screen calls it: the rows of SIS_OPCAO_MODULO.</summary>
 Public Class OpcModuloTests
 
     <Fact>

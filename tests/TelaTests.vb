@@ -1,7 +1,7 @@
 Imports CRToolBar80
 Imports Xunit
 
-''' <summary>The screen's jobs (shared/JOBS.md), driven as a user does, and the rules they rest on.</summary>
+''' <summary>The screen, driven as a user drives it, and the rules it rests on.</summary>
 Public Class TelaTests
 
     <Fact>
