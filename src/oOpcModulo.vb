@@ -500,8 +500,6 @@ Erro_MoveDados:
         ' -----------------------------------------------------------------------------
         ' EXCLUI oOpcModulo
         ' -----------------------------------------------------------------------------
-        mvarSQL = ""
-
         mvarSQL = "DELETE FROM SIS_OPCAO_MODULO"
         mvarSQL = mvarSQL & " WHERE cfgNroModulo =%" & mcfgNroModulo
         mvarSQL = mvarSQL & " AND cfgNroOpcao =%" & mcfgNroOpcao
