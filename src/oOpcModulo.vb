@@ -193,9 +193,9 @@ Friend Class oOpcModulo
 
         On Error GoTo Erro_MontaSet
 
-        Dim mvarSQL As String
+        Dim sSQL As String
 
-        mvarSQL = "SELECT * FROM SIS_OPCAO_MODULO"
+        sSQL = "SELECT * FROM SIS_OPCAO_MODULO"
 
         ' The previous recordset is replaced, so a walk with LeProximo restarts from this query.
         mvarDset = Nothing
@@ -205,15 +205,15 @@ Friend Class oOpcModulo
         ' Inicia a montagem do FILTRO da query -----------------------
         ' *----------------------------------------------------------
 
-        mvarSQL = mvarSQL & " WHERE cfgNroModulo =%" & mcfgNroModulo
+        sSQL = sSQL & " WHERE cfgNroModulo =%" & mcfgNroModulo
 
         If Not (mvarTotalSet) Then
 
-            mvarSQL = mvarSQL & " AND cfgNroOpcao =%" & mcfgNroOpcao
+            sSQL = sSQL & " AND cfgNroOpcao =%" & mcfgNroOpcao
 
         Else
 
-            mvarSQL = mvarSQL & " ORDER BY cfgNroOpcao"
+            sSQL = sSQL & " ORDER BY cfgNroOpcao"
 
         End If
 
@@ -221,7 +221,7 @@ Friend Class oOpcModulo
         ' TRADUZ A QUERY:
         ' *----------------------------------------------------------
 
-        If oSql.CR_Traduz(mvarSQL, False) Then
+        If oSql.CR_Traduz(sSQL, False) Then
             ' SQL traduziu normalmente
 
             mvarDset = mvarCn.Execute(oSql.CR_SQLGerado, , 0)
@@ -275,7 +275,7 @@ Erro_MontaSet:
 
         On Error GoTo Erro_Salva
 
-        Dim mvarSQL As String
+        Dim sSQL As String
         Dim rs As ADODB.Recordset
 
         ' -----------------------------------------------------------------------------
@@ -285,11 +285,11 @@ Erro_MontaSet:
         mvarMsgErro = ""
 
         ' Verifica se o registro ja existe
-        mvarSQL = "SELECT * FROM SIS_OPCAO_MODULO"
-        mvarSQL = mvarSQL & " WHERE cfgNroModulo =%" & mcfgNroModulo
-        mvarSQL = mvarSQL & " AND cfgNroOpcao =%" & mcfgNroOpcao
+        sSQL = "SELECT * FROM SIS_OPCAO_MODULO"
+        sSQL = sSQL & " WHERE cfgNroModulo =%" & mcfgNroModulo
+        sSQL = sSQL & " AND cfgNroOpcao =%" & mcfgNroOpcao
 
-        If oSql.CR_Traduz(mvarSQL, False) Then
+        If oSql.CR_Traduz(sSQL, False) Then
             ' SQL traduziu normalmente
             rs = mvarCn.Execute(oSql.CR_SQLGerado, , 0)
         Else
@@ -306,71 +306,71 @@ Erro_MontaSet:
         If rs.EOF Then
             ' INSERT !!!
             ' Monta INSERT INTO SIS_OPCAO_MODULO...
-            mvarSQL = "INSERT INTO SIS_OPCAO_MODULO "
+            sSQL = "INSERT INTO SIS_OPCAO_MODULO "
 
-            mvarSQL = mvarSQL & "(cfgNroModulo,cfgNroOpcao,cfgTipo,cfgValorString,cfgValorInt,"
-            mvarSQL = mvarSQL & "cfgValorDec,cfgValorData) VALUES ("
+            sSQL = sSQL & "(cfgNroModulo,cfgNroOpcao,cfgTipo,cfgValorString,cfgValorInt,"
+            sSQL = sSQL & "cfgValorDec,cfgValorData) VALUES ("
 
-            mvarSQL = mvarSQL & "%" & mcfgNroModulo & ",%" & mcfgNroOpcao & ",%" & mcfgTipo
+            sSQL = sSQL & "%" & mcfgNroModulo & ",%" & mcfgNroOpcao & ",%" & mcfgTipo
 
             Select Case mcfgTipo
 
                 Case crEnumtipoCampo.crCriteriaString
 
-                    mvarSQL = mvarSQL & ",$[" & mcfgValorString & "],%0,#0,NULL)"
+                    sSQL = sSQL & ",$[" & mcfgValorString & "],%0,#0,NULL)"
 
                 Case crEnumtipoCampo.crCriteriaInteger
 
-                    mvarSQL = mvarSQL & ",NULL,%" & mcfgValorInt & ",%0,NULL)"
+                    sSQL = sSQL & ",NULL,%" & mcfgValorInt & ",%0,NULL)"
 
                 Case crEnumtipoCampo.crCriteriaDouble
 
-                    mvarSQL = mvarSQL & ",NULL,%0,#" & mcfgValorDec & ",NULL)"
+                    sSQL = sSQL & ",NULL,%0,#" & mcfgValorDec & ",NULL)"
 
                 Case crEnumtipoCampo.crCriteriaData
 
-                    mvarSQL = mvarSQL & ",NULL,%0,#0,@" & mcfgValorData & ")"
+                    sSQL = sSQL & ",NULL,%0,#0,@" & mcfgValorData & ")"
 
             End Select
 
         Else
             ' UPDATE !!!
             ' Monta o Update...
-            mvarSQL = "UPDATE SIS_OPCAO_MODULO"
+            sSQL = "UPDATE SIS_OPCAO_MODULO"
 
             Select Case mcfgTipo
 
                 Case crEnumtipoCampo.crCriteriaString
 
-                    mvarSQL = mvarSQL & " SET cfgValorString =$[" & mcfgValorString
-                    mvarSQL = mvarSQL & "],cfgValorInt=%0,cfgValorDec=#0,cfgValorData=NULL"
+                    sSQL = sSQL & " SET cfgValorString =$[" & mcfgValorString
+                    sSQL = sSQL & "],cfgValorInt=%0,cfgValorDec=#0,cfgValorData=NULL"
 
                 Case crEnumtipoCampo.crCriteriaInteger
 
-                    mvarSQL = mvarSQL & " SET cfgValorInt=%" & mcfgValorInt
-                    mvarSQL = mvarSQL & ",cfgValorString=NULL,cfgValorDec=#0,cfgValorData=NULL"
+                    sSQL = sSQL & " SET cfgValorInt=%" & mcfgValorInt
+                    sSQL = sSQL & ",cfgValorString=NULL,cfgValorDec=#0,cfgValorData=NULL"
 
                 Case crEnumtipoCampo.crCriteriaDouble
 
-                    mvarSQL = mvarSQL & " SET cfgValorDec=#" & mcfgValorDec
-                    mvarSQL = mvarSQL & ",cfgValorString=NULL,cfgValorInt=%0,cfgValorData=NULL"
+                    sSQL = sSQL & " SET cfgValorDec=#" & mcfgValorDec
+                    sSQL = sSQL & ",cfgValorString=NULL,cfgValorInt=%0,cfgValorData=NULL"
 
                 Case crEnumtipoCampo.crCriteriaData
 
-                    mvarSQL = mvarSQL & " SET cfgValorData=@" & mcfgValorData
-                    mvarSQL = mvarSQL & ",cfgValorString=NULL,cfgValorInt=%0,cfgValorDec=#0"
+                    sSQL = sSQL & " SET cfgValorData=@" & mcfgValorData
+                    sSQL = sSQL & ",cfgValorString=NULL,cfgValorInt=%0,cfgValorDec=#0"
 
             End Select
 
             ' cfgTipo is rewritten as well, so saving with a different Tipo changes the type of an
             ' existing option.
-            mvarSQL = mvarSQL & ",cfgTipo=%" & mcfgTipo
-            mvarSQL = mvarSQL & " WHERE cfgNroModulo =%" & mcfgNroModulo
-            mvarSQL = mvarSQL & " AND cfgNroOpcao =%" & mcfgNroOpcao
+            sSQL = sSQL & ",cfgTipo=%" & mcfgTipo
+            sSQL = sSQL & " WHERE cfgNroModulo =%" & mcfgNroModulo
+            sSQL = sSQL & " AND cfgNroOpcao =%" & mcfgNroOpcao
 
         End If
 
-        If oSql.CR_Traduz(mvarSQL, False) Then
+        If oSql.CR_Traduz(sSQL, False) Then
             ' SQL traduziu normalmente
             mvarCn.Execute(oSql.CR_SQLGerado, , -1)
         Else
@@ -495,16 +495,16 @@ Erro_MoveDados:
 
         On Error GoTo Erro_Exclui
 
-        Dim mvarSQL As String
+        Dim sSQL As String
 
         ' -----------------------------------------------------------------------------
         ' EXCLUI oOpcModulo
         ' -----------------------------------------------------------------------------
-        mvarSQL = "DELETE FROM SIS_OPCAO_MODULO"
-        mvarSQL = mvarSQL & " WHERE cfgNroModulo =%" & mcfgNroModulo
-        mvarSQL = mvarSQL & " AND cfgNroOpcao =%" & mcfgNroOpcao
+        sSQL = "DELETE FROM SIS_OPCAO_MODULO"
+        sSQL = sSQL & " WHERE cfgNroModulo =%" & mcfgNroModulo
+        sSQL = sSQL & " AND cfgNroOpcao =%" & mcfgNroOpcao
 
-        If oSql.CR_Traduz(mvarSQL, False) Then
+        If oSql.CR_Traduz(sSQL, False) Then
             'SQL traduziu normalmente
             mvarCn.Execute(oSql.CR_SQLGerado, , -1)
         Else
